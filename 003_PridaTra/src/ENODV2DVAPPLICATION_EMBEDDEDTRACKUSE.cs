@@ -1,0 +1,12 @@
+namespace PridaTra
+{
+    /// <summary>
+    /// Passed as its ordinal, so member order is significant.
+    /// </summary>
+    public enum ENODV2DVAPPLICATION_EMBEDDEDTRACKUSE
+    {
+        EmTrackUseBoth,
+        EmTrackUseAudio,
+        EmTrackUseVideo
+    }
+}

@@ -1,0 +1,12 @@
+namespace PridaTra
+{
+    /// <summary>
+    /// Passed as its ordinal; do not reorder.
+    /// </summary>
+    public enum ENODV2DVAPPLICATION_LOGO_APPEARANCE
+    {
+        Opaque,
+        SemiTransparent,
+        Transparent
+    }
+}
