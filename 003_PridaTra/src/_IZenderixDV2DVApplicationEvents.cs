@@ -68,8 +68,8 @@ namespace PridaTra
         /// </summary>
         public int m_dwCookie;
 
-        public ZenderixDV2DVAppEvent_NewEmbeddedDataAvailableEventHandler m_NewEmbeddedDataAvailableDelegate;
+        public _IZenderixDV2DVApplicationEvents_NewEmbeddedDataAvailableEventHandler m_NewEmbeddedDataAvailableDelegate;
 
-        public ZenderixDV2DVAppEvent_NewGraphStateEventHandler m_NewGraphStateDelegate;
+        public _IZenderixDV2DVApplicationEvents_NewGraphStateEventHandler m_NewGraphStateDelegate;
     }
 }
