@@ -128,6 +128,76 @@ Public Class EmbeddedForm
         proc.EmbeddedTimecodeEnable = TimecodeCheckBox.Checked
     End Sub
 
+    Private Sub ReadRecordingDateSettings()
+        If proc Is Nothing Then
+            Exit Sub
+        End If
+        Dim DateSrc As Short
+        Dim DateDestTrack As Short
+        Dim Days As Short
+        Dim Months As Short
+        Dim Years As Short
+        proc.GetEmbeddedDateConfig(DateSrc, DateDestTrack, Days, Months, Years)
+        Dim Enable = proc.EmbeddedDateEnable
+        RecDateCheckBox.Checked = Enable
+        ' The same source and track codes as SendRecordingDateSettings.
+        UseCurrentDateRadio.Checked = (DateSrc = 0)
+        AddDateRadioButton.Checked = (DateSrc = 2)
+        SubDateRadioButton.Checked = (DateSrc = 3)
+        DateBothTracksRadioButton.Checked = (DateDestTrack = 0)
+        DateAudioTrackRadioButton.Checked = (DateDestTrack = 1)
+        DateVideoTrackRadioButton.Checked = (DateDestTrack = 2)
+        DateDaysTextBox.Text = Str(Days)
+        DateMonthsTextBox.Text = Str(Months)
+        DateYearsTextBox.Text = Str(Years)
+    End Sub
+
+    Private Sub ReadRecordingTimeSettings()
+        If proc Is Nothing Then
+            Exit Sub
+        End If
+        Dim TimeSrc As Short
+        Dim TimeDestTrack As Short
+        Dim Hours As Short
+        Dim Min As Short
+        Dim Sec As Short
+        Dim AdjustDate As Boolean
+        proc.GetEmbeddedTimeConfig(TimeSrc, TimeDestTrack, Hours, Min, Sec, AdjustDate)
+        Dim Enable = proc.EmbeddedTimeEnable
+        RecTimeCheckBox.Checked = Enable
+        UseCurrentTimeRadio.Checked = (TimeSrc = 0)
+        AddTimeRadioButton.Checked = (TimeSrc = 2)
+        SubTimeRadioButton.Checked = (TimeSrc = 3)
+        TimeBothTracksRadioButton.Checked = (TimeDestTrack = 0)
+        TimeAudioTrackRadioButton.Checked = (TimeDestTrack = 1)
+        TimeVideoTrackRadioButton.Checked = (TimeDestTrack = 2)
+        TimeAdjustDateCheckBox.Checked = AdjustDate
+        TimeHoursTextBox.Text = Str(Hours)
+        TimeMinutesTextBox.Text = Str(Min)
+        TimeSecondsTextBox.Text = Str(Sec)
+    End Sub
+
+    Private Sub ReadRecordingTimecodeSettings()
+        If proc Is Nothing Then
+            Exit Sub
+        End If
+        Dim TimecodeSrc As Short
+        Dim Hours As Short
+        Dim Min As Short
+        Dim Sec As Short
+        Dim Frames As Short
+        proc.GetEmbeddedTimecodeConfig(TimecodeSrc, Hours, Min, Sec, Frames)
+        Dim Enable = proc.EmbeddedTimecodeEnable
+        TimecodeCheckBox.Checked = Enable
+        TimecodeUseCurrentTimeRadio.Checked = (TimecodeSrc = 0)
+        AddTimecodeRadioButton.Checked = (TimecodeSrc = 2)
+        SubTimecodeRadioButton.Checked = (TimecodeSrc = 3)
+        TimecodeHoursTextBox.Text = Str(Hours)
+        TimecodeMinutesTextBox.Text = Str(Min)
+        TimecodeSecondsTextBox.Text = Str(Sec)
+        TimecodeFramesTextBox.Text = Str(Frames)
+    End Sub
+
     Private Sub ReadSceneDetectionSettings()
         If proc Is Nothing Then
             Exit Sub
