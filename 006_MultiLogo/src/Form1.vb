@@ -66,7 +66,7 @@ Public Class Form1
         LogoImageSourceTextBox.Text = "Select an input device first"
 
         For C = 0 To MaxLogoCount - 1
-            LogoConfiguration(C).Appearance = PridaTra.ENODV2DVAPPLICATION_LOGO_APPEARANCE.ENODV2DVAPPLICATION_LOGO_APPEARANCE_OPAQUE
+            LogoConfiguration(C).Appearance = PridaTra.ENODV2DVAPPLICATION_LOGO_APPEARANCE.Opaque
             ' Defaults must stay inside the spinner ranges set in the designer (X 0 to 719, Y 0 to
             ' 479). They are copied into those controls further down, and NumericUpDown.Value
             ' throws outside its range.
@@ -100,14 +100,14 @@ Public Class Form1
         AutoEvents.Checked = True
         ' Only these two event kinds are requested. The mask is set on the struct, and then the
         ' whole struct is assigned to EventFlags.
-        ApplicationEvents.Flags = PridaTra.ENODV2DVAPPLICATION_EVENT_FLAGS.ENODV2DVAPPLICATION_EVENT_FLAG_NEWEMBEDDEDDATA Or PridaTra.ENODV2DVAPPLICATION_EVENT_FLAGS.ENODV2DVAPPLICATION_EVENT_FLAG_NEWGRAPHSTATE
+        ApplicationEvents.Flags = PridaTra.ENODV2DVAPPLICATION_EVENT_FLAGS.EmbeddedData Or PridaTra.ENODV2DVAPPLICATION_EVENT_FLAGS.GraphState
         Processor.EventFlags = ApplicationEvents
 
         Block = False
 
         ' Switch to GDI windows on the monitors
         Processor.UseVMRForMonitorWindows = False
-        ' The value 1 overrides the MEDIUM default for both monitors.
+        ' The value 1 overrides the Quarter default for both monitors.
         SetInputMonitor(1)
         SetOutputMonitor(1)
 
@@ -142,32 +142,32 @@ Public Class Form1
     Private Sub UpdateLogoConfiguration(ByVal Index As UInteger)
 
         ' Appearance ?
-        If (LogoConfiguration(Index).Changes.Flags And PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGE_FLAG.ENODV2DVAPPLICATION_LOGO_CHANGE_APPEARANCE) <> 0 Then
+        If (LogoConfiguration(Index).Changes.Flags And PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.Appearance) <> 0 Then
             Processor.SetLogoAppearanceEx(Index, LogoConfiguration(Index).Appearance)
         End If
 
         ' Filename ?
-        If (LogoConfiguration(Index).Changes.Flags And PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGE_FLAG.ENODV2DVAPPLICATION_LOGO_CHANGE_FILENAME) <> 0 Then
+        If (LogoConfiguration(Index).Changes.Flags And PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.Filename) <> 0 Then
             Processor.SetLogoFilenameEx(Index, LogoConfiguration(Index).Filename)
         End If
 
         ' Is PAL/NTSC ?
-        If (LogoConfiguration(Index).Changes.Flags And PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGE_FLAG.ENODV2DVAPPLICATION_LOGO_CHANGE_IS_NTSC) <> 0 Then
+        If (LogoConfiguration(Index).Changes.Flags And PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.IsNTSC) <> 0 Then
             Processor.SetLogoIsNTSCEx(Index, LogoConfiguration(Index).IsNTSC <> 0)
         End If
 
         ' Logo Origin Mode ?
-        If (LogoConfiguration(Index).Changes.Flags And PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGE_FLAG.ENODV2DVAPPLICATION_LOGO_CHANGE_ORIGIN) <> 0 Then
+        If (LogoConfiguration(Index).Changes.Flags And PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.Origin) <> 0 Then
             Processor.SetLogoOriginModeEx(Index, LogoConfiguration(Index).Origin)
         End If
 
         ' X Origin Value ?
-        If (LogoConfiguration(Index).Changes.Flags And PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGE_FLAG.ENODV2DVAPPLICATION_LOGO_CHANGE_X) <> 0 Then
+        If (LogoConfiguration(Index).Changes.Flags And PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.OriginX) <> 0 Then
             Processor.SetLogoOriginXEx(Index, LogoConfiguration(Index).OriginX)
         End If
 
         ' Y Origin Value ?
-        If (LogoConfiguration(Index).Changes.Flags And PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGE_FLAG.ENODV2DVAPPLICATION_LOGO_CHANGE_Y) <> 0 Then
+        If (LogoConfiguration(Index).Changes.Flags And PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.OriginY) <> 0 Then
             Processor.SetLogoOriginYEx(Index, LogoConfiguration(Index).OriginY)
         End If
 
@@ -191,17 +191,17 @@ Public Class Form1
         ' States other than these three leave the buttons as they are.
         Select Case State
 
-            Case PridaTra.ENODV2DVAPPLICATION_GRAPH_STATE.ENODV2DVAPPLICATION_GRAPH_STATE_STOPPED
+            Case PridaTra.ENODV2DVAPPLICATION_GRAPH_STATE.GRAPH_STOPPED
                 ProcessorStart.Enabled = True
                 ProcessorPause.Enabled = True
                 ProcessorStop.Enabled = False
 
-            Case PridaTra.ENODV2DVAPPLICATION_GRAPH_STATE.ENODV2DVAPPLICATION_GRAPH_STATE_PAUSED
+            Case PridaTra.ENODV2DVAPPLICATION_GRAPH_STATE.GRAPH_PAUSED
                 ProcessorStart.Enabled = True
                 ProcessorPause.Enabled = False
                 ProcessorStop.Enabled = True
 
-            Case PridaTra.ENODV2DVAPPLICATION_GRAPH_STATE.ENODV2DVAPPLICATION_GRAPH_STATE_RUNNING
+            Case PridaTra.ENODV2DVAPPLICATION_GRAPH_STATE.GRAPH_RUNNING
                 ProcessorStart.Enabled = False
                 ProcessorPause.Enabled = True
                 ProcessorStop.Enabled = True
@@ -226,7 +226,7 @@ Public Class Form1
                 LogoConfiguration(ActiveLogo).Filename = NewFilename
                 ' The mask is replaced rather than combined, so only the filename is sent. Fields
                 ' not flagged in this call stay as the processor already has them.
-                LogoConfiguration(ActiveLogo).Changes.Flags = PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGE_FLAG.ENODV2DVAPPLICATION_LOGO_CHANGE_FILENAME
+                LogoConfiguration(ActiveLogo).Changes.Flags = PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.Filename
                 UpdateLogoConfiguration(ActiveLogo)
             End If
         End If
@@ -272,7 +272,7 @@ Public Class Form1
         End Try
 
         ' Only enable the start button if the processor is stopped
-        If Processor.ProcessorGraphMode <> PridaTra.ENODV2DVAPPLICATION_GRAPH_MODE.ENODV2DVAPPLICATION_GRAPH_MODE_NONE Then
+        If Processor.ProcessorGraphMode <> PridaTra.ENODV2DVAPPLICATION_GRAPH_MODE.INCOMPLETE Then
             ProcessorStart.Enabled = True
             ProcessorPause.Enabled = False
             ProcessorStop.Enabled = False
@@ -315,7 +315,7 @@ Public Class Form1
         End Try
 
         ' Only enable the start button if the processor is stopped
-        If Processor.ProcessorGraphMode <> PridaTra.ENODV2DVAPPLICATION_GRAPH_MODE.ENODV2DVAPPLICATION_GRAPH_MODE_NONE Then
+        If Processor.ProcessorGraphMode <> PridaTra.ENODV2DVAPPLICATION_GRAPH_MODE.INCOMPLETE Then
             ProcessorStart.Enabled = True
             ProcessorPause.Enabled = False
             ProcessorStop.Enabled = False
@@ -348,7 +348,7 @@ Public Class Form1
         End If
 
         LogoConfiguration(ActiveLogo).OriginX = NewOriginX
-        LogoConfiguration(ActiveLogo).Changes.Flags = PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGE_FLAG.ENODV2DVAPPLICATION_LOGO_CHANGE_X
+        LogoConfiguration(ActiveLogo).Changes.Flags = PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.OriginX
         UpdateLogoConfiguration(ActiveLogo)
     End Sub
 
@@ -362,7 +362,7 @@ Public Class Form1
         End If
 
         LogoConfiguration(ActiveLogo).OriginY = NewOriginY
-        LogoConfiguration(ActiveLogo).Changes.Flags = PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGE_FLAG.ENODV2DVAPPLICATION_LOGO_CHANGE_Y
+        LogoConfiguration(ActiveLogo).Changes.Flags = PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.OriginY
         UpdateLogoConfiguration(ActiveLogo)
     End Sub
 
@@ -383,7 +383,7 @@ Public Class Form1
         End If
 
         LogoConfiguration(ActiveLogo).Appearance = NewAppearance
-        LogoConfiguration(ActiveLogo).Changes.Flags = PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGE_FLAG.ENODV2DVAPPLICATION_LOGO_CHANGE_APPEARANCE
+        LogoConfiguration(ActiveLogo).Changes.Flags = PridaTra.ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.Appearance
         UpdateLogoConfiguration(ActiveLogo)
     End Sub
 
@@ -435,6 +435,19 @@ Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' While the box is checked, the processor's two events reach their handlers above.
+    ''' </summary>
+    Private Sub AutoEvents_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If AutoEvents.Checked Then
+            AddHandler Processor.NewEmbeddedDataAvailable, AddressOf HandleNewEmbeddedDataAvailableEvent
+            AddHandler Processor.NewGraphState, AddressOf HandleNewGraphState
+        Else
+            RemoveHandler Processor.NewEmbeddedDataAvailable, AddressOf HandleNewEmbeddedDataAvailableEvent
+            RemoveHandler Processor.NewGraphState, AddressOf HandleNewGraphState
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Redraws all three fields whether or not they changed.
     ''' </summary>
     Private Sub UpdateDateTimeDisplay()
@@ -450,35 +463,35 @@ Public Class Form1
     ''' device, the same as in GetDeviceControlTransportState.
     ''' </summary>
     Private Sub InputSearchRev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InputSearchRev.Click
-        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON_SEARCH_REV, True)
+        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_TRANSPORT_CONTROL.SEARCH_REV, True)
     End Sub
 
     Private Sub InputPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InputPlay.Click
-        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON_PLAY, True)
+        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_TRANSPORT_CONTROL.PLAY, True)
     End Sub
 
     Private Sub InputPause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InputPause.Click
-        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON_PAUSE, True)
+        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_TRANSPORT_CONTROL.PAUSE, True)
     End Sub
 
     Private Sub InputSearchFwd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InputSearchFwd.Click
-        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON_SEARCH_FWD, True)
+        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_TRANSPORT_CONTROL.SEARCH_FWD, True)
     End Sub
 
     Private Sub InputRew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InputRew.Click
-        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON_REW, True)
+        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_TRANSPORT_CONTROL.REW, True)
     End Sub
 
     Private Sub InputRec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InputRec.Click
-        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON_REC, True)
+        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_TRANSPORT_CONTROL.REC, True)
     End Sub
 
     Private Sub InputStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InputStop.Click
-        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON_STOP, True)
+        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_TRANSPORT_CONTROL.STOP, True)
     End Sub
 
     Private Sub InputFfw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InputFfw.Click
-        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON_FF, True)
+        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_TRANSPORT_CONTROL.FFW, True)
     End Sub
 
 #End Region
@@ -486,35 +499,35 @@ Public Class Form1
 #Region "Output Device Control"
 
     Private Sub OutputSearchRev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutputSearchRev.Click
-        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON_SEARCH_REV, False)
+        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_TRANSPORT_CONTROL.SEARCH_REV, False)
     End Sub
 
     Private Sub OutputPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutputPlay.Click
-        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON_PLAY, False)
+        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_TRANSPORT_CONTROL.PLAY, False)
     End Sub
 
     Private Sub OutputPause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutputPause.Click
-        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON_PAUSE, False)
+        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_TRANSPORT_CONTROL.PAUSE, False)
     End Sub
 
     Private Sub OutputSearchFwd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutputSearchFwd.Click
-        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON_SEARCH_FWD, False)
+        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_TRANSPORT_CONTROL.SEARCH_FWD, False)
     End Sub
 
     Private Sub OutputRew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutputRew.Click
-        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON_REW, False)
+        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_TRANSPORT_CONTROL.REW, False)
     End Sub
 
     Private Sub OutputRec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutputRec.Click
-        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON_REC, False)
+        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_TRANSPORT_CONTROL.REC, False)
     End Sub
 
     Private Sub OutputStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutputStop.Click
-        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON_STOP, False)
+        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_TRANSPORT_CONTROL.STOP, False)
     End Sub
 
     Private Sub OutputFfw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutputFfw.Click
-        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON.ENODV2DVAPPLICATION_DEVICE_CONTROL_BUTTON_FF, False)
+        Processor.ClickDeviceControlButton(PridaTra.ENODV2DVAPPLICATION_TRANSPORT_CONTROL.FFW, False)
     End Sub
 
 #End Region
@@ -522,7 +535,7 @@ Public Class Form1
 #Region "Helper Functions"
 
     ''' <summary>
-    ''' Enabled comes from each CAN_ flag and Checked from the matching activity flag. The check
+    ''' Enabled comes from each Enable flag and Checked from the matching Set flag. The check
     ''' boxes have AutoCheck off, so clicking one sends the command, but its checked look changes
     ''' only here.
     ''' </summary>
@@ -533,41 +546,41 @@ Public Class Form1
         InputState = Processor.GetDeviceControlTransportState(True)
         OutputState = Processor.GetDeviceControlTransportState(False)
 
-        InputPause.Enabled = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_CAN_PAUSE) <> 0
-        InputPause.Checked = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_PAUSED) <> 0
-        InputPlay.Enabled = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_CAN_PLAY) <> 0
-        InputPlay.Checked = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_PLAYING) <> 0
-        InputRec.Enabled = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_CAN_REC) <> 0
-        InputRec.Checked = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_RECORDING) <> 0
-        InputStop.Enabled = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_CAN_STOP) <> 0
-        InputStop.Checked = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_STOPPING) <> 0
+        InputPause.Enabled = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.PauseEnable) <> 0
+        InputPause.Checked = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.PauseSet) <> 0
+        InputPlay.Enabled = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.PlayEnable) <> 0
+        InputPlay.Checked = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.PlaySet) <> 0
+        InputRec.Enabled = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.RecEnable) <> 0
+        InputRec.Checked = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.RecSet) <> 0
+        InputStop.Enabled = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.StopEnable) <> 0
+        InputStop.Checked = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.StopSet) <> 0
 
-        InputRew.Enabled = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_CAN_REW) <> 0
-        InputRew.Checked = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_DOING_REW) <> 0
-        InputFfw.Enabled = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_CAN_FF) <> 0
-        InputFfw.Checked = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_DOING_FF) <> 0
-        InputSearchFwd.Enabled = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_CAN_SEARCH_FWD) <> 0
-        InputSearchFwd.Checked = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_DOING_SEARCH_FWD) <> 0
-        InputSearchRev.Enabled = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_CAN_SEARCH_REV) <> 0
-        InputSearchRev.Checked = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_DOING_SEARCH_REV) <> 0
+        InputRew.Enabled = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.RewEnable) <> 0
+        InputRew.Checked = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.RewSet) <> 0
+        InputFfw.Enabled = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.FfwEnable) <> 0
+        InputFfw.Checked = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.FfwSet) <> 0
+        InputSearchFwd.Enabled = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.SearchFwdEnable) <> 0
+        InputSearchFwd.Checked = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.SearchFwdSet) <> 0
+        InputSearchRev.Enabled = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.SearchRevEnable) <> 0
+        InputSearchRev.Checked = (InputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.SearchRevSet) <> 0
 
-        OutputPause.Enabled = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_CAN_PAUSE) <> 0
-        OutputPause.Checked = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_PAUSED) <> 0
-        OutputPlay.Enabled = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_CAN_PLAY) <> 0
-        OutputPlay.Checked = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_PLAYING) <> 0
-        OutputRec.Enabled = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_CAN_REC) <> 0
-        OutputRec.Checked = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_RECORDING) <> 0
-        OutputStop.Enabled = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_CAN_STOP) <> 0
-        OutputStop.Checked = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_STOPPING) <> 0
+        OutputPause.Enabled = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.PauseEnable) <> 0
+        OutputPause.Checked = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.PauseSet) <> 0
+        OutputPlay.Enabled = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.PlayEnable) <> 0
+        OutputPlay.Checked = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.PlaySet) <> 0
+        OutputRec.Enabled = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.RecEnable) <> 0
+        OutputRec.Checked = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.RecSet) <> 0
+        OutputStop.Enabled = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.StopEnable) <> 0
+        OutputStop.Checked = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.StopSet) <> 0
 
-        OutputRew.Enabled = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_CAN_REW) <> 0
-        OutputRew.Checked = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_DOING_REW) <> 0
-        OutputFfw.Enabled = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_CAN_FF) <> 0
-        OutputFfw.Checked = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_DOING_FF) <> 0
-        OutputSearchFwd.Enabled = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_CAN_SEARCH_FWD) <> 0
-        OutputSearchFwd.Checked = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_DOING_SEARCH_FWD) <> 0
-        OutputSearchRev.Enabled = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_CAN_SEARCH_REV) <> 0
-        OutputSearchRev.Checked = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAGS.ENODV2DVAPPLICATION_TRANSPORTSTATE_FLAG_DOING_SEARCH_REV) <> 0
+        OutputRew.Enabled = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.RewEnable) <> 0
+        OutputRew.Checked = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.RewSet) <> 0
+        OutputFfw.Enabled = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.FfwEnable) <> 0
+        OutputFfw.Checked = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.FfwSet) <> 0
+        OutputSearchFwd.Enabled = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.SearchFwdEnable) <> 0
+        OutputSearchFwd.Checked = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.SearchFwdSet) <> 0
+        OutputSearchRev.Enabled = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.SearchRevEnable) <> 0
+        OutputSearchRev.Checked = (OutputState.TransportStateFlags And ENODV2DVAPPLICATION_DEVICE_CONTROL_TRANSPORTSTATE_FLAGS.SearchRevSet) <> 0
 
     End Sub
 
@@ -579,13 +592,13 @@ Public Class Form1
         Processor.SetOutputAsFile(Filename, False, Type1)
     End Sub
 
-    Private Sub SetInputMonitor(Optional ByVal Resolution As UInt64 = ENODV2DVAPPLICATION_VIDEO_RESOLUTION.ENODV2DVAPPLICATION_VIDEO_RESOLUTION_MEDIUM)
+    Private Sub SetInputMonitor(Optional ByVal Resolution As UInt64 = ENODV2DVAPPLICATION_DVRESOLUTION.Quarter)
         ' Reading Handle creates the PictureBox's window if it does not exist yet.
         Processor.InputMonitorWnd = InputMonitor.Handle
         Processor.InputMonitorResolution = Resolution
     End Sub
 
-    Private Sub SetOutputMonitor(Optional ByVal Resolution As UInt64 = ENODV2DVAPPLICATION_VIDEO_RESOLUTION.ENODV2DVAPPLICATION_VIDEO_RESOLUTION_MEDIUM)
+    Private Sub SetOutputMonitor(Optional ByVal Resolution As UInt64 = ENODV2DVAPPLICATION_DVRESOLUTION.Quarter)
         Processor.OutputMonitorWnd = OutputMonitor.Handle
         Processor.OutputMonitorResolution = Resolution
     End Sub
