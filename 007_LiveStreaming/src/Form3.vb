@@ -23,6 +23,25 @@ Public Class Form3
     Private WithEvents Processor As PridaTra.ZenderixDV2DVApplication
 #End Region
 
+    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Processor = New PridaTra.ZenderixDV2DVApplication
+        EncoderApp = New WMEncoderApp
+        Encoder = EncoderApp.Encoder
+        AddHandler Encoder.OnStateChange, AddressOf Encoder1_OnStateChange
+
+        PopulateComboBoxes()
+        LogoAppearanceCombo.SelectedIndex = 0
+
+        EncoderReady = BuildEncoderSession()
+        UpdateEncoderButtons()
+
+        ' Only new embedded data is asked for: it brings the dropped frame counts up to date.
+        Dim ApplicationEvents As ENODV2DVAPPLICATION_EVENTS
+        ApplicationEvents.Flags = ENODV2DVAPPLICATION_EVENT_FLAGS.EmbeddedData
+        Processor.EventFlags = ApplicationEvents
+        Processor.EventsEnable = True
+    End Sub
+
 #Region "WME Control/Configuration"
     Private Function BuildEncoderSession() As Boolean
         Dim IP As WMEncoderLib.IWMEncProfile
@@ -147,7 +166,7 @@ Public Class Form3
     End Sub
 
     Private Sub ShowProcessor_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowProcessor.CheckedChanged
-        Processor.VisibleEnable() = ShowProcessor.Checked
+        Processor.Visible() = ShowProcessor.Checked
     End Sub
 
     Private Sub EncoderStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EncoderStart.Click
@@ -278,7 +297,7 @@ Public Class Form3
         '
         'Enable the buttons so that they can be used to restart the processor
         '
-        If Processor.ProcessorGraphMode <> ENODV2DVAPPLICATION_GRAPH_MODE.ENODV2DVAPPLICATION_GRAPH_NONE Then
+        If Processor.ProcessorGraphMode <> ENODV2DVAPPLICATION_GRAPH_MODE.INCOMPLETE Then
             ProcessorStart.Enabled = True
             ProcessorPause.Enabled = False
             ProcessorStop.Enabled = False
@@ -335,7 +354,7 @@ Public Class Form3
             Me.Cookie = Processor.AddVirtualDVOutputChain(0)
         End If
 
-        If Processor.ProcessorGraphMode <> ENODV2DVAPPLICATION_GRAPH_MODE.ENODV2DVAPPLICATION_GRAPH_NONE Then
+        If Processor.ProcessorGraphMode <> ENODV2DVAPPLICATION_GRAPH_MODE.INCOMPLETE Then
             ProcessorStart.Enabled = True
             ProcessorPause.Enabled = False
             ProcessorStop.Enabled = False
@@ -438,6 +457,25 @@ Public Class Form3
         End If
     End Sub
 
+    ''' <summary>
+    ''' Sends logo 0 only the fields whose bit is set in LogoConfiguration.Changes.Flags, in the
+    ''' order of Form1.UpdateLogoConfiguration in MultiLogo.
+    ''' </summary>
+    Private Sub UpdateLogoConfiguration()
+        If (LogoConfiguration.Changes.Flags And ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.Appearance) <> 0 Then
+            Processor.SetLogoAppearanceEx(0, LogoConfiguration.Appearance)
+        End If
+        If (LogoConfiguration.Changes.Flags And ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.Filename) <> 0 Then
+            Processor.SetLogoFilenameEx(0, LogoConfiguration.Filename)
+        End If
+        If (LogoConfiguration.Changes.Flags And ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.OriginX) <> 0 Then
+            Processor.SetLogoOriginXEx(0, LogoConfiguration.OriginX)
+        End If
+        If (LogoConfiguration.Changes.Flags And ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.OriginY) <> 0 Then
+            Processor.SetLogoOriginYEx(0, LogoConfiguration.OriginY)
+        End If
+    End Sub
+
     '
     'Change the processor output
     '
@@ -447,7 +485,7 @@ Public Class Form3
     '
     ' Get the dropped frame counts and display them
     '
-    Private Sub Processor_NewEmbeddedDataAvailable()
+    Private Sub Processor_NewEmbeddedDataAvailable() Handles Processor.NewEmbeddedDataAvailable
         Dim pcDropped As Long
         Dim pcDroppedNoItem As Long
 

@@ -62,6 +62,13 @@ Module Forms
     End Sub
 
     ''' <summary>
+    ''' The encoder stand-in's sample profiles file, which the README's start command uses.
+    ''' </summary>
+    Sub UseSampleProfiles()
+        Environment.SetEnvironmentVariable("WMENCODER_PROFILES", IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Forms).Assembly.Location), "profiles.txt"))
+    End Sub
+
+    ''' <summary>
     ''' The processor stand-in's trace lines written while the action runs.
     ''' </summary>
     Function Trace(ByVal action As Action) As String()
