@@ -77,6 +77,13 @@ Public Class EmbeddedTests
     End Sub
 
     <Fact>
+    Sub ClosingQuitsTheProcessor()
+        Dim Form As New EmbeddedForm
+        Form.Show()
+        Assert.Equal({"Quit()"}, Trace(AddressOf Form.Close))
+    End Sub
+
+    <Fact>
     Sub BinaryGroupIsSentSignedAndShownUnsigned()
         Dim Form As New EmbeddedForm
         Form.Show()

@@ -15,7 +15,9 @@ Public Class LiveStreamingTests
     End Sub
 
     Sub Dispose() Implements IDisposable.Dispose
-        Form.ButtonClose.PerformClick()
+        If Not Form.IsDisposed Then
+            Form.ButtonClose.PerformClick()
+        End If
     End Sub
 
     Private ReadOnly Property Encoder As WMEncoder
@@ -69,6 +71,20 @@ Public Class LiveStreamingTests
         Assert.Equal({"SetLogoOriginXEx(0, 32)"}, Trace(Sub() Form.LogoXCoordinate.Value = 32))
         Assert.Equal({"SetLogoOriginYEx(0, 8)"}, Trace(Sub() Form.LogoYCoordinate.Value = 8))
         Assert.Equal({"SetLogoAppearanceEx(0, SemiTransparent)"}, Trace(Sub() Form.LogoAppearanceCombo.SelectedIndex = 1))
+    End Sub
+
+    <Fact>
+    Sub TheShowBoxesShowTheProcessorAndTheEncoder()
+        Form.ShowProcessor.Checked = True
+        Assert.True(Member(Of ZenderixDV2DVApplication)(Form, "Processor").Visible)
+        Form.ShowEncoder.Checked = True
+        Assert.True(Member(Of WMEncoderApp)(Form, "EncoderApp").Visible)
+    End Sub
+
+    <Fact>
+    Sub CloseQuitsTheProcessorAndCloses()
+        Assert.Equal({"Quit()"}, Trace(AddressOf Form.ButtonClose.PerformClick))
+        Assert.True(Form.IsDisposed)
     End Sub
 
     <Fact>

@@ -13,7 +13,9 @@ Public Class MultiLogoTests
     End Sub
 
     Sub Dispose() Implements IDisposable.Dispose
-        Form.Close()
+        If Not Form.IsDisposed Then
+            Form.Close()
+        End If
     End Sub
 
     Private ReadOnly Property Processor As ZenderixDV2DVApplication
@@ -67,6 +69,7 @@ Public Class MultiLogoTests
         Assert.Equal({"SetLogoOriginXEx(0, 352)"}, Trace(Sub() Form.LogoXCoordinate.Value = 352))
         Assert.Equal({"SetLogoAppearanceEx(0, Transparent)"}, Trace(Sub() Form.LogoAppearanceCombo.SelectedIndex = 2))
         Assert.Equal({"SetLogoVisibleEx(0, True)"}, Trace(Sub() Form.LogoVisible.Checked = True))
+        Assert.Equal({"LogoOverlayEnable = False"}, Trace(Sub() Form.EnableLogoOverlay.Checked = False))
 
         ' Switching shows logo 1's own values and sends nothing.
         Assert.Empty(Trace(Sub() Form.ActiveLogoControl.Value = 1))
@@ -127,6 +130,11 @@ Public Class MultiLogoTests
         Assert.True(Form.OutputFfw.Checked AndAlso Form.OutputRec.Enabled)
         Assert.True(Form.InputStop.Checked)
         Assert.False(Form.InputPlay.Checked)
+    End Sub
+
+    <Fact>
+    Sub ClosingQuitsTheProcessor()
+        Assert.Equal({"Quit()"}, Trace(AddressOf Form.Close))
     End Sub
 
     <Fact>

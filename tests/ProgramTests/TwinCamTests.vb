@@ -87,6 +87,14 @@ Public Class TwinCamTests
     End Sub
 
     <Fact>
+    Sub ClosingQuitsAllFourProcessors()
+        UseSampleDevices()
+        Dim Form As New MainForm
+        Form.Show()
+        Assert.Equal(4, Trace(AddressOf Form.Close).Count(Function(Line) Line = "Quit()"))
+    End Sub
+
+    <Fact>
     Sub FileNamesReplaceCharactersNotAllowedInAFileName()
         UseDevices("input external: Cam:1 ""A""/B*?<>|\", "input: Enosoft Virtual DV Source", "output: Enosoft Virtual DV Renderer")
         Dim Form As New MainForm
