@@ -35,9 +35,9 @@ Module Forms
     End Sub
 
     ''' <summary>
-    ''' Lets the form handle its pending messages, for at least the given time.
+    ''' Lets the form handle its messages for the given time.
     ''' </summary>
-    Sub Pump(Optional ByVal seconds As Double = 0)
+    Sub Pump(ByVal seconds As Double)
         Dim Until As Date = Now.AddSeconds(seconds)
         Do
             Application.DoEvents()

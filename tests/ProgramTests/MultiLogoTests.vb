@@ -140,7 +140,7 @@ Public Class MultiLogoTests
     <Fact>
     Sub UIntToIntKeepsTheBitsOfPacksAboveInt32MaxValue()
         Assert.Equal(-1, Invoke(Form, "UIntToInt", UInteger.MaxValue))
-        Assert.Equal(Integer.MinValue, Invoke(Form, "UIntToInt", CUInt(2147483648UI)))
+        Assert.Equal(Integer.MinValue, Invoke(Form, "UIntToInt", 2147483648UI))
         Assert.Equal(Integer.MaxValue, Invoke(Form, "UIntToInt", CUInt(Integer.MaxValue)))
     End Sub
 End Class
