@@ -244,7 +244,7 @@ Public Class CamForm
         ' Str puts a leading space before positive tick counts, so a device "Cam:1" gives "Cam_1 "
         ' followed by the ticks.
         FileName = SourceText.Text & Str(Now.Ticks) ' Create an unique name
-        FileName = FolderName & "\" & FileRegex.Replace(FileName, "_") & ".avi" ' Replace all invalid characters with _
+        FileName = FolderName & FileRegex.Replace(FileName, "_") & ".avi" ' Replace all invalid characters with _
         Return FileName
     End Function
 

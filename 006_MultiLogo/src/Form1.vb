@@ -80,9 +80,10 @@ Public Class Form1
             LogoVisibility(C) = False
         Next
 
-        ' Only logo 0 is sent here. Other logos reach the processor one field at a time, when that
-        ' field is edited while they are active.
-        UpdateLogoConfiguration(ActiveLogo)
+        ' Every logo is sent here, so each starts with the settings the form shows for it.
+        For C = 0 To MaxLogoCount - 1
+            UpdateLogoConfiguration(C)
+        Next
 
         ' Update UI Elements to reflect current settings
         LogoXCoordinate.Value = LogoConfiguration(ActiveLogo).OriginX

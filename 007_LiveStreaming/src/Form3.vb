@@ -212,7 +212,7 @@ Public Class Form3
 
         AxWindowsMediaPlayer1.Ctlcontrols.stop()
         EncoderStart.Enabled = True
-        EncoderPause.Enabled = True
+        EncoderPause.Enabled = False
         EncoderStop.Enabled = False
         ShowEncoder.Enabled = True
     End Sub

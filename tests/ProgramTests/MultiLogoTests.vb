@@ -64,6 +64,19 @@ Public Class MultiLogoTests
     End Sub
 
     <Fact>
+    Sub StartingSendsTheSettingsOfEveryLogo()
+        Dim Started As New Form1
+        Dim Sent As String() = Trace(AddressOf Started.Show)
+        Started.Close()
+        For Logo As Integer = 0 To Processor.LogoMaxCount - 1
+            Assert.Contains("SetLogoAppearanceEx(" & Logo & ", Opaque)", Sent)
+            Assert.Contains("SetLogoIsNTSCEx(" & Logo & ", True)", Sent)
+            Assert.Contains("SetLogoOriginXEx(" & Logo & ", 320)", Sent)
+            Assert.Contains("SetLogoOriginYEx(" & Logo & ", 240)", Sent)
+        Next
+    End Sub
+
+    <Fact>
     Sub ALogoEditSendsOnlyItsFieldForTheActiveLogo()
         ChooseDevices()
         Assert.Equal({"SetLogoOriginXEx(0, 352)"}, Trace(Sub() Form.LogoXCoordinate.Value = 352))

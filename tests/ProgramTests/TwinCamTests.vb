@@ -35,7 +35,7 @@ Public Class TwinCamTests
             Dim Lines As String() = Trace(AddressOf Form.StartCaptureButton.PerformClick)
             Dim Chains = Lines.Where(Function(Line) Line.StartsWith("AddType1AVIOutputChain(")).ToArray()
             Assert.Equal(2, Chains.Length)
-            Assert.Matches("^AddType1AVIOutputChain\(C:\\\\DV Camera 1 \d+\.avi\)$", Chains(0))
+            Assert.Matches("^AddType1AVIOutputChain\(C:\\DV Camera 1 \d+\.avi\)$", Chains(0))
 
             Lines = Trace(AddressOf Form.StopCaptureButton.PerformClick)
             Assert.Equal(2, Lines.Count(Function(Line) Line = "RemoveOutputChain(1)"))
@@ -100,7 +100,7 @@ Public Class TwinCamTests
         Dim Form As New MainForm
         Form.Show()
         Try
-            Assert.Matches("^C:\\\\Cam_1 _A__B______ \d+\.avi$", Panes(Form)(0).CreateFileName())
+            Assert.Matches("^C:\\Cam_1 _A__B______ \d+\.avi$", Panes(Form)(0).CreateFileName())
         Finally
             Form.Close()
         End Try
