@@ -33,8 +33,7 @@ namespace PridaTra
         /// </summary>
         public void NewEmbeddedDataAvailable()
         {
-            bool flag = this.m_NewEmbeddedDataAvailableDelegate != null;
-            if (flag)
+            if (this.m_NewEmbeddedDataAvailableDelegate != null)
             {
                 this.m_NewEmbeddedDataAvailableDelegate();
             }
@@ -46,8 +45,7 @@ namespace PridaTra
         /// </summary>
         public void NewGraphState(int lState)
         {
-            bool flag = this.m_NewGraphStateDelegate != null;
-            if (flag)
+            if (this.m_NewGraphStateDelegate != null)
             {
                 this.m_NewGraphStateDelegate(lState);
             }

@@ -6,25 +6,9 @@ namespace PridaTra {
             System.Runtime.InteropServices.ComTypes.IConnectionPoint Icp;
             // Interface ID of the event interface; the container must expose a connection point
             // for it.
-            System.Guid sinkid = ((System.Guid)(new System.Guid(new byte[] {
-                        (byte)57,
-                        (byte)178,
-                        (byte)16,
-                        (byte)221,
-                        (byte)155,
-                        (byte)250,
-                        (byte)201,
-                        (byte)71,
-                        (byte)171,
-                        (byte)255,
-                        (byte)32,
-                        (byte)162,
-                        (byte)227,
-                        (byte)243,
-                        (byte)18,
-                        (byte)21})));
+            System.Guid sinkid = typeof(_IZenderixDV2DVApplicationEvents).GUID;
             m_ConnectionPointContainer.FindConnectionPoint(ref sinkid, out Icp);
-            m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(Icp));
+            m_ConnectionPoint = Icp;
             // One list holds the sinks for both events.
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
@@ -62,7 +46,7 @@ namespace PridaTra {
                             // skipped. Only the first match is removed, so a handler added twice
                             // needs two removes.
                             if (((aSinkHelper.m_NewEmbeddedDataAvailableDelegate != null) 
-                                        && aSinkHelper.m_NewEmbeddedDataAvailableDelegate.Equals(((System.Delegate)(handler))))) {
+                                        && aSinkHelper.m_NewEmbeddedDataAvailableDelegate.Equals(handler))) {
                                 m_aEventSinkHelpers.RemoveAt(index);
                                 m_ConnectionPoint.Unadvise(aSinkHelper.m_dwCookie);
                                 // cnt is the count before removal, so a value of 1 means the list
@@ -111,7 +95,7 @@ namespace PridaTra {
                             _IZenderixDV2DVApplicationEvents_SinkHelper aSinkHelper = ((_IZenderixDV2DVApplicationEvents_SinkHelper)(m_aEventSinkHelpers[index]));
                             // Same matching and teardown rules as remove_NewEmbeddedDataAvailable.
                             if (((aSinkHelper.m_NewGraphStateDelegate != null) 
-                                        && aSinkHelper.m_NewGraphStateDelegate.Equals(((System.Delegate)(handler))))) {
+                                        && aSinkHelper.m_NewGraphStateDelegate.Equals(handler))) {
                                 m_aEventSinkHelpers.RemoveAt(index);
                                 m_ConnectionPoint.Unadvise(aSinkHelper.m_dwCookie);
                                 if ((cnt > 1)) {
