@@ -27,7 +27,7 @@ Public Class Form3
         Processor = New PridaTra.ZenderixDV2DVApplication
         EncoderApp = New WMEncoderApp
         Encoder = EncoderApp.Encoder
-        AddHandler Encoder.OnStateChange, AddressOf Encoder1_OnStateChange
+        AddHandler Encoder.OnStateChange, AddressOf Encoder_OnStateChange
 
         PopulateComboBoxes()
         LogoAppearanceCombo.SelectedIndex = 0
@@ -264,7 +264,7 @@ Public Class Form3
 
 
 #Region "WME Event Handling"
-    Private Sub Encoder1_OnStateChange(ByVal enumState As WMEncoderLib.WMENC_ENCODER_STATE)
+    Private Sub Encoder_OnStateChange(ByVal enumState As WMEncoderLib.WMENC_ENCODER_STATE)
         UpdateEncoderButtons()
     End Sub
 #End Region
@@ -392,9 +392,8 @@ Public Class Form3
         End If
 
         ' Flags is assigned, not OR-ed, so each update marks only the one field this handler
-        ' changed. The handlers use 1 for the file name, 2 for appearance, 8 for origin X and 16
-        ' for origin Y.
-        LogoConfiguration.Changes.Flags = 2
+        ' changed.
+        LogoConfiguration.Changes.Flags = ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.Appearance
         UpdateLogoConfiguration()
     End Sub
 
@@ -412,7 +411,7 @@ Public Class Form3
             LogoConfiguration.OriginX = NewXCoordinate
         End If
 
-        LogoConfiguration.Changes.Flags = 8
+        LogoConfiguration.Changes.Flags = ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.OriginX
         UpdateLogoConfiguration()
     End Sub
 
@@ -430,7 +429,7 @@ Public Class Form3
             LogoConfiguration.OriginY = NewYCoordinate
         End If
 
-        LogoConfiguration.Changes.Flags = 16
+        LogoConfiguration.Changes.Flags = ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.OriginY
         UpdateLogoConfiguration()
     End Sub
 
@@ -451,7 +450,7 @@ Public Class Form3
                 LogoImageSourceTextBox.Text = LogoOpenFileDialog.FileName
                 LogoConfiguration.Filename = LogoOpenFileDialog.FileName
 
-                LogoConfiguration.Changes.Flags = 1
+                LogoConfiguration.Changes.Flags = ENODV2DVAPPLICATION_LOGO_CONFIG_CHANGES_FLAGS.Filename
                 UpdateLogoConfiguration()
             End If
         End If
