@@ -55,26 +55,25 @@ Public Class EmbeddedForm
         Dim DateSrc As Short
         Dim DateDestTrack As Short
         ' Radios in one panel are exclusive, so at most one branch applies. If none is checked,
-        ' the Short stays 0. Source value 1 is never sent from here.
+        ' the Short stays 0. EmUseSpecific is never sent from here.
         If UseCurrentDateRadio.Checked Then
-            DateSrc = 0
+            DateSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseCurrent
         End If
         If AddDateRadioButton.Checked Then
-            DateSrc = 2
+            DateSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseAdd
         End If
         If SubDateRadioButton.Checked Then
-            DateSrc = 3
+            DateSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseSubtract
         End If
 
-        ' Track codes are 0 for both tracks, 1 for audio only and 2 for video only.
         If DateBothTracksRadioButton.Checked Then
-            DateDestTrack = 0
+            DateDestTrack = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDTRACKUSE.EmTrackUseBoth
         End If
         If DateAudioTrackRadioButton.Checked Then
-            DateDestTrack = 1
+            DateDestTrack = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDTRACKUSE.EmTrackUseAudio
         End If
         If DateVideoTrackRadioButton.Checked Then
-            DateDestTrack = 2
+            DateDestTrack = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDTRACKUSE.EmTrackUseVideo
         End If
         proc.SetEmbeddedDateConfig(DateSrc, DateDestTrack, Val(DateDaysTextBox.Text), Val(DateMonthsTextBox.Text), Val(DateYearsTextBox.Text))
         proc.EmbeddedDateEnable = RecDateCheckBox.Checked
@@ -86,25 +85,25 @@ Public Class EmbeddedForm
         End If
         Dim TimeSrc As Short
         Dim TimeDestTrack As Short
-        ' These use the same source codes as the date: 0 current, 2 add, 3 subtract.
+        ' These use the same source codes as the date.
         If UseCurrentTimeRadio.Checked Then
-            TimeSrc = 0
+            TimeSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseCurrent
         End If
         If AddTimeRadioButton.Checked Then
-            TimeSrc = 2
+            TimeSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseAdd
         End If
         If SubTimeRadioButton.Checked Then
-            TimeSrc = 3
+            TimeSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseSubtract
         End If
 
         If TimeBothTracksRadioButton.Checked Then
-            TimeDestTrack = 0
+            TimeDestTrack = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDTRACKUSE.EmTrackUseBoth
         End If
         If TimeAudioTrackRadioButton.Checked Then
-            TimeDestTrack = 1
+            TimeDestTrack = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDTRACKUSE.EmTrackUseAudio
         End If
         If TimeVideoTrackRadioButton.Checked Then
-            TimeDestTrack = 2
+            TimeDestTrack = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDTRACKUSE.EmTrackUseVideo
         End If
         proc.SetEmbeddedTimeConfig(TimeSrc, TimeDestTrack, Val(TimeHoursTextBox.Text), Val(TimeMinutesTextBox.Text), Val(TimeSecondsTextBox.Text), TimeAdjustDateCheckBox.Checked)
         proc.EmbeddedTimeEnable = RecTimeCheckBox.Checked
@@ -116,13 +115,13 @@ Public Class EmbeddedForm
         End If
         Dim TimecodeSrc As Short
         If TimecodeUseCurrentTimeRadio.Checked Then
-            TimecodeSrc = 0
+            TimecodeSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseCurrent
         End If
         If AddTimecodeRadioButton.Checked Then
-            TimecodeSrc = 2
+            TimecodeSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseAdd
         End If
         If SubTimecodeRadioButton.Checked Then
-            TimecodeSrc = 3
+            TimecodeSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseSubtract
         End If
         proc.SetEmbeddedTimecodeConfig(TimecodeSrc, Val(TimecodeHoursTextBox.Text), Val(TimecodeMinutesTextBox.Text), Val(TimecodeSecondsTextBox.Text), Val(TimecodeFramesTextBox.Text))
         proc.EmbeddedTimecodeEnable = TimecodeCheckBox.Checked
@@ -141,12 +140,12 @@ Public Class EmbeddedForm
         Dim Enable = proc.EmbeddedDateEnable
         RecDateCheckBox.Checked = Enable
         ' The same source and track codes as SendRecordingDateSettings.
-        UseCurrentDateRadio.Checked = (DateSrc = 0)
-        AddDateRadioButton.Checked = (DateSrc = 2)
-        SubDateRadioButton.Checked = (DateSrc = 3)
-        DateBothTracksRadioButton.Checked = (DateDestTrack = 0)
-        DateAudioTrackRadioButton.Checked = (DateDestTrack = 1)
-        DateVideoTrackRadioButton.Checked = (DateDestTrack = 2)
+        UseCurrentDateRadio.Checked = (DateSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseCurrent)
+        AddDateRadioButton.Checked = (DateSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseAdd)
+        SubDateRadioButton.Checked = (DateSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseSubtract)
+        DateBothTracksRadioButton.Checked = (DateDestTrack = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDTRACKUSE.EmTrackUseBoth)
+        DateAudioTrackRadioButton.Checked = (DateDestTrack = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDTRACKUSE.EmTrackUseAudio)
+        DateVideoTrackRadioButton.Checked = (DateDestTrack = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDTRACKUSE.EmTrackUseVideo)
         DateDaysTextBox.Text = Str(Days)
         DateMonthsTextBox.Text = Str(Months)
         DateYearsTextBox.Text = Str(Years)
@@ -165,12 +164,12 @@ Public Class EmbeddedForm
         proc.GetEmbeddedTimeConfig(TimeSrc, TimeDestTrack, Hours, Min, Sec, AdjustDate)
         Dim Enable = proc.EmbeddedTimeEnable
         RecTimeCheckBox.Checked = Enable
-        UseCurrentTimeRadio.Checked = (TimeSrc = 0)
-        AddTimeRadioButton.Checked = (TimeSrc = 2)
-        SubTimeRadioButton.Checked = (TimeSrc = 3)
-        TimeBothTracksRadioButton.Checked = (TimeDestTrack = 0)
-        TimeAudioTrackRadioButton.Checked = (TimeDestTrack = 1)
-        TimeVideoTrackRadioButton.Checked = (TimeDestTrack = 2)
+        UseCurrentTimeRadio.Checked = (TimeSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseCurrent)
+        AddTimeRadioButton.Checked = (TimeSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseAdd)
+        SubTimeRadioButton.Checked = (TimeSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseSubtract)
+        TimeBothTracksRadioButton.Checked = (TimeDestTrack = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDTRACKUSE.EmTrackUseBoth)
+        TimeAudioTrackRadioButton.Checked = (TimeDestTrack = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDTRACKUSE.EmTrackUseAudio)
+        TimeVideoTrackRadioButton.Checked = (TimeDestTrack = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDTRACKUSE.EmTrackUseVideo)
         TimeAdjustDateCheckBox.Checked = AdjustDate
         TimeHoursTextBox.Text = Str(Hours)
         TimeMinutesTextBox.Text = Str(Min)
@@ -189,9 +188,9 @@ Public Class EmbeddedForm
         proc.GetEmbeddedTimecodeConfig(TimecodeSrc, Hours, Min, Sec, Frames)
         Dim Enable = proc.EmbeddedTimecodeEnable
         TimecodeCheckBox.Checked = Enable
-        TimecodeUseCurrentTimeRadio.Checked = (TimecodeSrc = 0)
-        AddTimecodeRadioButton.Checked = (TimecodeSrc = 2)
-        SubTimecodeRadioButton.Checked = (TimecodeSrc = 3)
+        TimecodeUseCurrentTimeRadio.Checked = (TimecodeSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseCurrent)
+        AddTimecodeRadioButton.Checked = (TimecodeSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseAdd)
+        SubTimecodeRadioButton.Checked = (TimecodeSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseSubtract)
         TimecodeHoursTextBox.Text = Str(Hours)
         TimecodeMinutesTextBox.Text = Str(Min)
         TimecodeSecondsTextBox.Text = Str(Sec)

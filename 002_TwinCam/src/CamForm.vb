@@ -78,10 +78,10 @@ Public Class CamForm
             .CurrentOutputDevice = "Enosoft Virtual DV Renderer"
 
             .TextOverlayEnable = True
-            .SetTextOverlayCustomText(8, "Demo - " + RecorderProc.CurrentInputDevice)
-            .SetTextOverlayItemPosition(8, 30, 240)
-            .SetTextOverlayItemEnable(8, True)
-            .SetTextOverlayItemStyle(8, 2)
+            .SetTextOverlayCustomText(PridaTra.ENODV2DVAPPLICATION_TEXTOVERLAY.Custom0, "Demo - " + RecorderProc.CurrentInputDevice)
+            .SetTextOverlayItemPosition(PridaTra.ENODV2DVAPPLICATION_TEXTOVERLAY.Custom0, 30, 240)
+            .SetTextOverlayItemEnable(PridaTra.ENODV2DVAPPLICATION_TEXTOVERLAY.Custom0, True)
+            .SetTextOverlayItemStyle(PridaTra.ENODV2DVAPPLICATION_TEXTOVERLAY.Custom0, PridaTra.ENODV2DVAPPLICATION_TEXTOVERLAY_STYLE.StyleOpaque)
 
             .RunProcessor()
         End With
@@ -133,7 +133,7 @@ Public Class CamForm
         ' The monitor draws into the picture box, while the recorder shows no window.
         MonitorProc.OutputMonitorWnd = VideoPictureBox.Handle.ToInt32
 
-        MonitorProc.OutputMonitorResolution = 1
+        MonitorProc.OutputMonitorResolution = PridaTra.ENODV2DVAPPLICATION_DVRESOLUTION.Half
         MonitorProc.Caption = "Monitor"
 
         Return True

@@ -108,9 +108,9 @@ Public Class Form1
 
         ' Switch to GDI windows on the monitors
         Processor.UseVMRForMonitorWindows = False
-        ' The value 1 overrides the Quarter default for both monitors.
-        SetInputMonitor(1)
-        SetOutputMonitor(1)
+        ' Half overrides the Quarter default for both monitors.
+        SetInputMonitor(ENODV2DVAPPLICATION_DVRESOLUTION.Half)
+        SetOutputMonitor(ENODV2DVAPPLICATION_DVRESOLUTION.Half)
 
     End Sub
 
