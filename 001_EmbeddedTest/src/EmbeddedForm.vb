@@ -139,7 +139,6 @@ Public Class EmbeddedForm
         proc.GetEmbeddedDateConfig(DateSrc, DateDestTrack, Days, Months, Years)
         Dim Enable = proc.EmbeddedDateEnable
         RecDateCheckBox.Checked = Enable
-        ' The same source and track codes as SendRecordingDateSettings.
         UseCurrentDateRadio.Checked = (DateSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseCurrent)
         AddDateRadioButton.Checked = (DateSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseAdd)
         SubDateRadioButton.Checked = (DateSrc = PridaTra.ENODV2DVAPPLICATION_EMBEDDEDUSE.EmUseSubtract)
